@@ -578,7 +578,7 @@ Module BRANOVO_Import
             If BRANOVO_Var.Tnt2.Trim = "" Then
                 ' The third argument is the comparison mode, not a start position; the search runs
                 ' over the trimmed list.
-                Idx = InStr(Tnts.Trim, ",", 1)
+                Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                 If Idx > 0 Then
                     ' With no co-head, the first listed member takes the Tnt2 slot as a Dependent,
                     ' so up to nine members (Tnt2 to Tnt10) can be filled in this branch.
@@ -596,7 +596,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt3 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt3 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt3 = Mid(BRANOVO_Var.Tnt3.Trim, 1, 50)
@@ -615,7 +615,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt4 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt4 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt4 = Mid(BRANOVO_Var.Tnt4.Trim, 1, 50)
@@ -632,7 +632,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt5 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt5 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt5 = Mid(BRANOVO_Var.Tnt5.Trim, 1, 50)
@@ -649,7 +649,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt6 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt6 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt6 = Mid(BRANOVO_Var.Tnt6.Trim, 1, 50)
@@ -666,7 +666,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt7 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt7 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt7 = Mid(BRANOVO_Var.Tnt7.Trim, 1, 50)
@@ -683,7 +683,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt8 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt8 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt8 = Mid(BRANOVO_Var.Tnt8.Trim, 1, 50)
@@ -700,7 +700,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt9 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt9 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt9 = Mid(BRANOVO_Var.Tnt9.Trim, 1, 50)
@@ -717,7 +717,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt10 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     ' Tnt10 is the final slot. If the remainder still holds a comma, only the part
                     ' before it is kept, and the names after it are not stored anywhere.
                     If Idx > 0 Then
@@ -735,7 +735,7 @@ Module BRANOVO_Import
             Else 'Tnt2 already existed
                 ' The co-head already holds Tnt2, so the list starts at Tnt3 and at most eight
                 ' members (Tnt3 to Tnt10) are filled.
-                Idx = InStr(Tnts.Trim, ",", 1)
+                Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                 If Idx > 0 Then
                     BRANOVO_Var.Tnt3 = Mid(Tnts.Trim, 1, Idx - 1)
                     BRANOVO_Var.Tnt3 = Mid(BRANOVO_Var.Tnt3.Trim, 1, 50)
@@ -748,7 +748,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt4 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt4 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt4 = Mid(BRANOVO_Var.Tnt4.Trim, 1, 50)
@@ -765,7 +765,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt5 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt5 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt5 = Mid(BRANOVO_Var.Tnt5.Trim, 1, 50)
@@ -782,7 +782,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt6 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt6 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt6 = Mid(BRANOVO_Var.Tnt6.Trim, 1, 50)
@@ -799,7 +799,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt7 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt7 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt7 = Mid(BRANOVO_Var.Tnt7.Trim, 1, 50)
@@ -816,7 +816,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt8 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt8 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt8 = Mid(BRANOVO_Var.Tnt8.Trim, 1, 50)
@@ -833,7 +833,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt9 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt9 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt9 = Mid(BRANOVO_Var.Tnt9.Trim, 1, 50)
@@ -850,7 +850,7 @@ Module BRANOVO_Import
 
                 Else
                     '------ Tnt10 ------
-                    Idx = InStr(Tnts.Trim, ",", 1)
+                    Idx = InStr(Tnts.Trim, ",", CompareMethod.Text)
                     If Idx > 0 Then
                         BRANOVO_Var.Tnt10 = Mid(Tnts.Trim, 1, Idx - 1)
                         BRANOVO_Var.Tnt10 = Mid(BRANOVO_Var.Tnt10.Trim, 1, 50)

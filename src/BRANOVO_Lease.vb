@@ -69,4 +69,13 @@ Partial Public Class BRANOVO_Lease
     Friend WithEvents Button12 As System.Windows.Forms.Button
     Friend WithEvents Button11 As System.Windows.Forms.Button
 
+    ''' <summary>
+    ''' Start-up: the program's folder holds the database files, and Get_Sys_Info runs the first-run
+    ''' setup while the system file is missing.
+    ''' </summary>
+    Private Sub BRANOVO_Lease_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        App_Path = My.Application.Info.DirectoryPath
+        Call Get_Sys_Info()
+    End Sub
+
 End Class
