@@ -9,8 +9,217 @@ Imports CrystalDecisions.Shared
 Partial Public Class BRANOVO_Lease
     Inherits System.Windows.Forms.Form
 
+    'Unit
+#Region "Unit Number and Address"
+
+    ''' <summary>
+    ''' Blue marks the box being edited; the whole text is selected so typing replaces it. The unit
+    ''' number is capped at the 12 characters the tenant list shows.
+    ''' </summary>
+    Private Sub Tx1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx1.Enter
+        Tx1.ForeColor = Blue
+        Tx1.MaxLength = 12
+        Tx1.SelectionStart = 0
+        Tx1.SelectionLength = Len(Tx1.Text)
+    End Sub
+
+    Private Sub Tx1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tx1.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            If Tx2.CanFocus = True Then Tx2.Focus()
+        ElseIf e.KeyCode = Keys.Up Then
+            If Tx48.CanFocus = True Then Tx48.Focus()
+        ElseIf e.KeyCode = Keys.Down Then
+            If Tx2.CanFocus = True Then Tx2.Focus()
+        End If
+    End Sub
+
+    Private Sub Tx1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx1.Validating
+        Unit_No = Tx1.Text.Trim
+        Tx1.ForeColor = Black
+    End Sub
+
+    Private Sub Tx2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx2.Enter
+        Tx2.ForeColor = Blue
+        Tx2.MaxLength = 50
+        Tx2.SelectionStart = 0
+        Tx2.SelectionLength = Len(Tx2.Text)
+    End Sub
+
+    Private Sub Tx2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tx2.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            If Tx3.CanFocus = True Then Tx3.Focus()
+        ElseIf e.KeyCode = Keys.Up Then
+            If Tx1.CanFocus = True Then Tx1.Focus()
+        ElseIf e.KeyCode = Keys.Down Then
+            If Tx3.CanFocus = True Then Tx3.Focus()
+        End If
+    End Sub
+
+    Private Sub Tx2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx2.Validating
+        Unit_Add = Tx2.Text.Trim
+        Tx2.ForeColor = Black
+    End Sub
+#End Region
+
+    'Head of household
+#Region "Tnt#1 - Name"
+
+    Private Sub Tx3_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx3.Enter
+        Tx3.ForeColor = Blue
+        Tx3.MaxLength = 50
+        Tx3.SelectionStart = 0
+        Tx3.SelectionLength = Len(Tx3.Text)
+    End Sub
+
+    Private Sub Tx3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tx3.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            If Tx4.CanFocus = True Then Tx4.Focus()
+        ElseIf e.KeyCode = Keys.Up Then
+            If Tx2.CanFocus = True Then Tx2.Focus()
+        ElseIf e.KeyCode = Keys.Down Then
+            If Tx4.CanFocus = True Then Tx4.Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' As Tx9_Validating: blanking the head's name also empties the head's birth date and
+    ''' relation.
+    ''' </summary>
+    Private Sub Tx3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx3.Validating
+        If Tx3.Text.Trim = "" Then
+            Tnt1 = ""
+            Tx4.Text = "" : Tnt1_BD = "" : Tx5.Text = "" : Tnt1_RHead = ""
+        Else
+            Tnt1 = Tx3.Text.Trim
+        End If
+        Tx3.ForeColor = Black
+    End Sub
+#End Region
+
+#Region "Enter Birth Date Tnt1 "
+
+    Private Sub Tx4_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx4.Enter
+        Tx4.ForeColor = Blue
+        Tx4.Text = Mid(Tx4.Text, 1, 2) + Mid(Tx4.Text, 4, 2) + Mid(Tx4.Text, 7, 4)
+        Tx4.MaxLength = 8
+        Tx4.SelectionStart = 0
+        Tx4.SelectionLength = Len(Tx4.Text)
+    End Sub
+
+    Private Sub Tx4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tx4.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            If Tx5.CanFocus = True Then Tx5.Focus()
+        ElseIf e.KeyCode = Keys.Up Then
+            If Tx3.CanFocus = True Then Tx3.Focus()
+        ElseIf e.KeyCode = Keys.Down Then
+            If Tx5.CanFocus = True Then Tx5.Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same checks as Tx7_Validating, applied to the head of household.
+    ''' </summary>
+    Private Sub Tx4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx4.Validating
+        Tnt1_BD = ""
+        If Tx4.Text.Trim = "" Then
+            Tx4.ForeColor = Black
+        ElseIf Tnt1.Trim = "" Then
+            Tx4.Text = ""
+            Tx4.MaxLength = 10
+            Tx4.ForeColor = Black
+            MsgBox("Head Tenant's Name must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+            Tx3.Focus()
+        Else
+            Dim pdob As String = Mid(Tx4.Text, 5, 4) + "," + Mid(Tx4.Text, 1, 2) + "," + Mid(Tx4.Text, 3, 2)
+            If Len(Trim(Tx4.Text)) = 8 And IsDate(pdob) = True Then
+                Tnt1_BD = Tx4.Text.Trim
+                Tx4.MaxLength = 10
+                Tx4.Text = Mid(Tx4.Text, 1, 2) + "/" + Mid(Tx4.Text, 3, 2) + "/" + Mid(Tx4.Text, 5, 4)
+                Tx4.ForeColor = Black
+            Else
+                MsgBox("Head Tenant's Birth Date is not a valid date!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+                Tx4.Text = ""
+                If Tx4.CanFocus = True Then Tx4.Focus()
+            End If
+        End If
+    End Sub
+#End Region
+
+#Region "Tnt1 - Relation"
+
+    Private Sub Tx5_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx5.Enter
+        Tx5.ForeColor = Blue
+        Tx5.MaxLength = 30
+        Tx5.SelectionStart = 0
+        Tx5.SelectionLength = Len(Tx5.Text)
+    End Sub
+
+    Private Sub Tx5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tx5.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            If Tx6.CanFocus = True Then Tx6.Focus()
+        ElseIf e.KeyCode = Keys.Up Then
+            If Tx4.CanFocus = True Then Tx4.Focus()
+        ElseIf e.KeyCode = Keys.Down Then
+            If Tx6.CanFocus = True Then Tx6.Focus()
+        End If
+    End Sub
+
+    Private Sub Tx5_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx5.Validating
+        Tnt1_RHead = Tx5.Text.Trim
+        Tx5.ForeColor = Black
+    End Sub
+#End Region
+
     'Tenant 2
+#Region "Tnt#2 - Name"
+
+    Private Sub Tx6_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx6.Enter
+        Tx6.ForeColor = Blue
+        Tx6.MaxLength = 50
+        Tx6.SelectionStart = 0
+        Tx6.SelectionLength = Len(Tx6.Text)
+    End Sub
+
+    Private Sub Tx6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tx6.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            If Tx7.CanFocus = True Then Tx7.Focus()
+        ElseIf e.KeyCode = Keys.Up Then
+            If Tx5.CanFocus = True Then Tx5.Focus()
+        ElseIf e.KeyCode = Keys.Down Then
+            If Tx7.CanFocus = True Then Tx7.Focus()
+        End If
+    End Sub
+
+    Private Sub Tx6_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx6.Validating
+        If Tx6.Text.Trim = "" Then
+            Tnt2 = ""
+            Tx7.Text = "" : Tnt2_BD = "" : Tx8.Text = "" : Tnt2_RHead = ""
+        Else
+            Tnt2 = Tx6.Text.Trim
+        End If
+        Tx6.ForeColor = Black
+    End Sub
+#End Region
+
 #Region "Enter Birth Date Tnt2 "
+
+    Private Sub Tx7_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx7.Enter
+        Tx7.ForeColor = Blue
+        Tx7.Text = Mid(Tx7.Text, 1, 2) + Mid(Tx7.Text, 4, 2) + Mid(Tx7.Text, 7, 4)
+        Tx7.MaxLength = 8
+        Tx7.SelectionStart = 0
+        Tx7.SelectionLength = Len(Tx7.Text)
+    End Sub
+
+    Private Sub Tx7_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tx7.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            If Tx8.CanFocus = True Then Tx8.Focus()
+        ElseIf e.KeyCode = Keys.Up Then
+            If Tx6.CanFocus = True Then Tx6.Focus()
+        ElseIf e.KeyCode = Keys.Down Then
+            If Tx8.CanFocus = True Then Tx8.Focus()
+        End If
+    End Sub
 
     ''' <summary>
     ''' Checks the member-2 birth date when focus leaves Tx7. On success it stores the typed digits

@@ -299,75 +299,7 @@ Public Class BRANOVO_TntSel
 
                 ' Each loaded value is also copied to its T_-prefixed twin, so right after loading
                 ' both sets of globals are equal.
-                BRANOVO_Var.T_Unit_No = BRANOVO_Var.Unit_No
-                BRANOVO_Var.T_Unit_Add = BRANOVO_Var.Unit_Add
-                BRANOVO_Var.T_Entr_Dt = BRANOVO_Var.Entr_Dt
-                BRANOVO_Var.T_AEff_Dt = BRANOVO_Var.AEff_Dt
-                BRANOVO_Var.T_AEnd_Dt = BRANOVO_Var.AEnd_Dt
-                BRANOVO_Var.T_REff_Dt = BRANOVO_Var.REff_Dt
-                BRANOVO_Var.T_REnd_Dt = BRANOVO_Var.REnd_Dt
-                BRANOVO_Var.T_MI_Dt = BRANOVO_Var.MI_Dt
-
-                BRANOVO_Var.T_L_Ver = BRANOVO_Var.L_Ver
-
-                BRANOVO_Var.T_FRP = BRANOVO_Var.FRP
-                BRANOVO_Var.T_LRP = BRANOVO_Var.LRP
-                BRANOVO_Var.T_MTP = BRANOVO_Var.MTP
-                BRANOVO_Var.T_HUD = BRANOVO_Var.HUD
-                BRANOVO_Var.T_SD = BRANOVO_Var.SD
-                BRANOVO_Var.T_Bas = BRANOVO_Var.Bas
-                BRANOVO_Var.T_Note_Rate = BRANOVO_Var.Note_Rate
-
-                BRANOVO_Var.T_UA = BRANOVO_Var.UA
-                BRANOVO_Var.T_AC_Elec = BRANOVO_Var.AC_Elec
-
-                BRANOVO_Var.T_Park = BRANOVO_Var.Park
-                BRANOVO_Var.T_Park_no = BRANOVO_Var.Park_no
-                BRANOVO_Var.T_Storage = BRANOVO_Var.Storage
-
-                BRANOVO_Var.T_Tnt1 = BRANOVO_Var.Tnt1
-                BRANOVO_Var.T_Tnt2 = BRANOVO_Var.Tnt2
-                BRANOVO_Var.T_Tnt3 = BRANOVO_Var.Tnt3
-                BRANOVO_Var.T_Tnt4 = BRANOVO_Var.Tnt4
-                BRANOVO_Var.T_Tnt5 = BRANOVO_Var.Tnt5
-                BRANOVO_Var.T_Tnt6 = BRANOVO_Var.Tnt6
-                BRANOVO_Var.T_Tnt7 = BRANOVO_Var.Tnt7
-                BRANOVO_Var.T_Tnt8 = BRANOVO_Var.Tnt8
-                BRANOVO_Var.T_Tnt9 = BRANOVO_Var.Tnt9
-                BRANOVO_Var.T_Tnt10 = BRANOVO_Var.Tnt10
-
-                BRANOVO_Var.T_Tnt1A = BRANOVO_Var.Tnt1A
-                BRANOVO_Var.T_Tnt2A = BRANOVO_Var.Tnt2A
-                BRANOVO_Var.T_Tnt3A = BRANOVO_Var.Tnt3A
-                BRANOVO_Var.T_Tnt4A = BRANOVO_Var.Tnt4A
-                BRANOVO_Var.T_Tnt5A = BRANOVO_Var.Tnt5A
-                BRANOVO_Var.T_Tnt6A = BRANOVO_Var.Tnt6A
-                BRANOVO_Var.T_Tnt7A = BRANOVO_Var.Tnt7A
-                BRANOVO_Var.T_Tnt8A = BRANOVO_Var.Tnt8A
-                BRANOVO_Var.T_Tnt9A = BRANOVO_Var.Tnt9A
-                BRANOVO_Var.T_Tnt10A = BRANOVO_Var.Tnt10A
-
-                BRANOVO_Var.T_Tnt1_BD = BRANOVO_Var.Tnt1_BD
-                BRANOVO_Var.T_Tnt2_BD = BRANOVO_Var.Tnt2_BD
-                BRANOVO_Var.T_Tnt3_BD = BRANOVO_Var.Tnt3_BD
-                BRANOVO_Var.T_Tnt4_BD = BRANOVO_Var.Tnt4_BD
-                BRANOVO_Var.T_Tnt5_BD = BRANOVO_Var.Tnt5_BD
-                BRANOVO_Var.T_Tnt6_BD = BRANOVO_Var.Tnt6_BD
-                BRANOVO_Var.T_Tnt7_BD = BRANOVO_Var.Tnt7_BD
-                BRANOVO_Var.T_Tnt8_BD = BRANOVO_Var.Tnt8_BD
-                BRANOVO_Var.T_Tnt9_BD = BRANOVO_Var.Tnt9_BD
-                BRANOVO_Var.T_Tnt10_BD = BRANOVO_Var.Tnt10_BD
-
-                BRANOVO_Var.T_Tnt1_RHead = BRANOVO_Var.Tnt1_RHead
-                BRANOVO_Var.T_Tnt2_RHead = BRANOVO_Var.Tnt2_RHead
-                BRANOVO_Var.T_Tnt3_RHead = BRANOVO_Var.Tnt3_RHead
-                BRANOVO_Var.T_Tnt4_RHead = BRANOVO_Var.Tnt4_RHead
-                BRANOVO_Var.T_Tnt5_RHead = BRANOVO_Var.Tnt5_RHead
-                BRANOVO_Var.T_Tnt6_RHead = BRANOVO_Var.Tnt6_RHead
-                BRANOVO_Var.T_Tnt7_RHead = BRANOVO_Var.Tnt7_RHead
-                BRANOVO_Var.T_Tnt8_RHead = BRANOVO_Var.Tnt8_RHead
-                BRANOVO_Var.T_Tnt9_RHead = BRANOVO_Var.Tnt9_RHead
-                BRANOVO_Var.T_Tnt10_RHead = BRANOVO_Var.Tnt10_RHead
+                BRANOVO_Var.Set_T_Tnt_Var()
 
             End If
             MyConnection.Close()

@@ -85,6 +85,32 @@ Module Ui
         Next
     End Sub
 
+    ''' <summary>
+    ''' The main window, shown as the program shows it, in a new program folder of the test's own.
+    ''' Its first start in the test folder is the first run: the setup is cancelled.
+    ''' </summary>
+    Function Lease() As BRANOVO_Lease
+        Dim F As BRANOVO_Lease = Global.BRANOVO.My.MyProject.Forms.BRANOVO_Lease
+        If Not F.Visible Then
+            Answer(" Initial Setup ...", Sub(S) Click(S, "Cancel"))
+            F.Show()
+        End If
+        NewAppPath()
+        File.Copy(Path.Combine(App_Path, "WICARHTNTINFO.M03"), Path.Combine(App_Path, "WICARHTNTINFO.MDB"))
+        Sql("PROJECTINFO.MDB", "Insert Into Proj (ID, P_Nm, P_CSZ, Landlord) Values (3, 'Test Court', 'Town, ST 00000', 'Test Court LLC')")
+        Proj_ID = 3
+        Clr_Tnt_Var()
+        Fill__Main_Screen()
+        Return F
+    End Function
+
+    ''' <summary>Types text into box as a user does, then moves on to the next box, which validates it.</summary>
+    Sub Type(ByVal box As TextBox, ByVal text As String, ByVal nextBox As Control)
+        box.Focus()
+        box.Text = text
+        nextBox.Focus()
+    End Sub
+
     ''' <summary>The control of form named name, at any depth.</summary>
     Function Box(ByVal form As Control, ByVal name As String) As Control
         Return form.Controls.Find(name, True)(0)
@@ -114,6 +140,8 @@ Module Ui
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Name), Path.Combine(Dir, Name))
         Next
         App_Path = Dir
+        ' The master file beside the build may have had projects added by hand.
+        Sql("PROJECTINFO.MDB", "Delete From Proj")
         Return Dir
     End Function
 
