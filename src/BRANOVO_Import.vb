@@ -589,6 +589,11 @@ Module BRANOVO_Import
                     ' comma-space separated. Example: "Ann, Bob, Cy" gives Idx 4 and the name
                     ' "Ann", and the remainder "Bob, Cy" starts at position 6.
                     Tnts = Mid(Tnts.Trim, Idx + 2, Len(Tnts.Trim))
+                Else
+                    BRANOVO_Var.Tnt2 = Tnts.Trim
+                    BRANOVO_Var.Tnt2 = Mid(BRANOVO_Var.Tnt2.Trim, 1, 50)
+                    BRANOVO_Var.Tnt2_RHead = "Dependent"
+                    Tnts = ""
                 End If
                 ' Each following slot runs only while text remains. Once a slot takes the last
                 ' name, Tnts becomes empty and every later slot is skipped.
@@ -743,6 +748,11 @@ Module BRANOVO_Import
                     ' Same comma-space step as above. The remaining slots then follow the same
                     ' chain as in the branch without a co-head.
                     Tnts = Mid(Tnts.Trim, Idx + 2, Len(Tnts.Trim))
+                Else
+                    BRANOVO_Var.Tnt3 = Tnts.Trim
+                    BRANOVO_Var.Tnt3 = Mid(BRANOVO_Var.Tnt3.Trim, 1, 50)
+                    BRANOVO_Var.Tnt3_RHead = "Dependent"
+                    Tnts = ""
                 End If
                 If Tnts.Trim = "" Then
 

@@ -454,9 +454,10 @@ Partial Public Class BRANOVO_Lease
 
    Private Sub Tx30_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx30.Enter
       Tx30.ForeColor = Color.Blue ' entry color
-      ' Amounts are edited without group separators. The text goes through Val and is rewritten
-      ' with two decimals: "850.50" stays "850.50" and an empty box becomes "0.00".
-      Tx30.Text = Format(Val(Tx30.Text), "######0.00") ' format
+      ' Amounts are edited without group separators. The commas are dropped, the text goes through
+      ' Val and is rewritten with two decimals: "1,234.50" becomes "1234.50" and an empty box
+      ' becomes "0.00".
+      Tx30.Text = Format(Val(Replace(Tx30.Text, ",", "")), "######0.00") ' format
       ' Ten characters fits the longest ungrouped value the pattern produces, such as
       ' "1234567.89".
       Tx30.MaxLength = 10 ' entry length
@@ -484,10 +485,10 @@ Partial Public Class BRANOVO_Lease
       ' On success Bas takes the numeric value and the box is regrouped: "1234.5" gives Bas 1234.5
       ' and shows "1,234.50".
       If IsNumeric(Tx30.Text) = True Then
-         Bas = Val(Tx30.Text)
+         Bas = CDbl(Tx30.Text)
          ' Twelve characters holds the grouped form, such as "1,234,567.89".
          Tx30.MaxLength = 12
-         Tx30.Text = Format(Val(Tx30.Text), "#,###,##0.00") ' format
+         Tx30.Text = Format(CDbl(Tx30.Text), "#,###,##0.00") ' format
          Tx30.ForeColor = Color.Black ' entry color
       Else
          ' A non-numeric entry shows a message, resets the box to "0.00" and returns focus,
@@ -506,7 +507,7 @@ Partial Public Class BRANOVO_Lease
    Private Sub Tx31_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx31.Enter
       Tx31.ForeColor = Color.Blue ' entry color
       ' Uses the same Val-and-format step as Tx30_Enter.
-      Tx31.Text = Format(Val(Tx31.Text), "######0.00") ' format
+      Tx31.Text = Format(Val(Replace(Tx31.Text, ",", "")), "######0.00") ' format
       Tx31.MaxLength = 10 ' entry length
       Tx31.SelectionStart = 0
       Tx31.SelectionLength = Len(Tx31.Text)
@@ -528,9 +529,9 @@ Partial Public Class BRANOVO_Lease
       If Tx31.Text = "" Then Tx31.Text = "0"
 
       If IsNumeric(Tx31.Text) = True Then
-         Note_Rate = Val(Tx31.Text)
+         Note_Rate = CDbl(Tx31.Text)
          Tx31.MaxLength = 12
-         Tx31.Text = Format(Val(Tx31.Text), "#,###,##0.00") ' format
+         Tx31.Text = Format(CDbl(Tx31.Text), "#,###,##0.00") ' format
          Tx31.ForeColor = Color.Black ' entry color
       Else
          MsgBox("Note Rate Rent must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -548,7 +549,7 @@ Partial Public Class BRANOVO_Lease
    Private Sub Tx32_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx32.Enter
       Tx32.ForeColor = Color.Blue ' entry color
       ' Uses the same Val-and-format step as Tx30_Enter.
-      Tx32.Text = Format(Val(Tx32.Text), "######0.00") ' format
+      Tx32.Text = Format(Val(Replace(Tx32.Text, ",", "")), "######0.00") ' format
       Tx32.MaxLength = 10 ' entry length
       Tx32.SelectionStart = 0
       Tx32.SelectionLength = Len(Tx32.Text)
@@ -571,9 +572,9 @@ Partial Public Class BRANOVO_Lease
       If Tx32.Text = "" Then Tx32.Text = "0"
 
       If IsNumeric(Tx32.Text) = True Then
-         UA = Val(Tx32.Text)
+         UA = CDbl(Tx32.Text)
          Tx32.MaxLength = 12
-         Tx32.Text = Format(Val(Tx32.Text), "#,###,##0.00") ' format
+         Tx32.Text = Format(CDbl(Tx32.Text), "#,###,##0.00") ' format
          Tx32.ForeColor = Color.Black ' entry color
       Else
          MsgBox("Utility Allowance must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -589,7 +590,7 @@ Partial Public Class BRANOVO_Lease
    Private Sub Tx33_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx33.Enter
       Tx33.ForeColor = Color.Blue ' entry color
       ' Uses the same Val-and-format step as Tx30_Enter.
-      Tx33.Text = Format(Val(Tx33.Text), "######0.00") ' format
+      Tx33.Text = Format(Val(Replace(Tx33.Text, ",", "")), "######0.00") ' format
       Tx33.MaxLength = 10 ' entry length
       Tx33.SelectionStart = 0
       Tx33.SelectionLength = Len(Tx33.Text)
@@ -613,9 +614,9 @@ Partial Public Class BRANOVO_Lease
 
       If IsNumeric(Tx33.Text) = True Then
          ' Example: "75" gives LRP 75 and then shows as "75.00".
-         LRP = Val(Tx33.Text)
+         LRP = CDbl(Tx33.Text)
          Tx33.MaxLength = 12
-         Tx33.Text = Format(Val(Tx33.Text), "#,###,##0.00") ' format
+         Tx33.Text = Format(CDbl(Tx33.Text), "#,###,##0.00") ' format
          Tx33.ForeColor = Color.Black ' entry color
       Else
          MsgBox("Last Rent Payment must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")

@@ -26,7 +26,7 @@ Partial Public Class BRANOVO_Lease
         ' Redisplays the amount as plain two-decimal text with no grouping so it can be typed
         ' over. For example, 850 comes back as 850.00, and an empty box shows 0.00 because Val of
         ' empty text is 0.
-        Tx34.Text = Format(Val(Tx34.Text), "######0.00")
+        Tx34.Text = Format(Val(Replace(Tx34.Text, ",", "")), "######0.00")
         ' Ten characters are allowed while typing. Validating raises the limit to 12 so the
         ' grouped display fits, as in 1,234,567.89, which is twelve characters long.
         Tx34.MaxLength = 10
@@ -63,11 +63,11 @@ Partial Public Class BRANOVO_Lease
 
             ' MTP gets the numeric value before the text is reformatted. Input 850.5 stores 850.5
             ' and then shows as 850.50.
-            MTP = Val(Tx34.Text)
+            MTP = CDbl(Tx34.Text)
             Tx34.MaxLength = 12
             ' Adds thousands grouping for display once editing is done; 1234.5 typed in becomes
             ' 1,234.50.
-            Tx34.Text = Format(Val(Tx34.Text), "#,###,##0.00")
+            Tx34.Text = Format(CDbl(Tx34.Text), "#,###,##0.00")
             Tx34.ForeColor = Color.Black
 
         Else
@@ -94,7 +94,7 @@ Partial Public Class BRANOVO_Lease
         Tx35.ForeColor = Color.Blue
         ' Uses the same editing cycle as the rent box: plain two-decimal text, ten characters,
         ' whole text selected.
-        Tx35.Text = Format(Val(Tx35.Text), "######0.00")
+        Tx35.Text = Format(Val(Replace(Tx35.Text, ",", "")), "######0.00")
         Tx35.MaxLength = 10
         Tx35.SelectionStart = 0
         Tx35.SelectionLength = Len(Tx35.Text)
@@ -124,9 +124,9 @@ Partial Public Class BRANOVO_Lease
 
             ' AC_Elec is only updated on numeric input; the error branch below leaves the earlier
             ' value in place.
-            AC_Elec = Val(Tx35.Text)
+            AC_Elec = CDbl(Tx35.Text)
             Tx35.MaxLength = 12
-            Tx35.Text = Format(Val(Tx35.Text), "#,###,##0.00")
+            Tx35.Text = Format(CDbl(Tx35.Text), "#,###,##0.00")
             Tx35.ForeColor = Color.Black
 
         Else
@@ -151,7 +151,7 @@ Partial Public Class BRANOVO_Lease
         Tx36.ForeColor = Color.Blue
         ' Strips the grouping back to plain two-decimal text for editing, as the other money boxes
         ' do.
-        Tx36.Text = Format(Val(Tx36.Text), "######0.00")
+        Tx36.Text = Format(Val(Replace(Tx36.Text, ",", "")), "######0.00")
         Tx36.MaxLength = 10
         Tx36.SelectionStart = 0
         Tx36.SelectionLength = Len(Tx36.Text)
@@ -180,9 +180,9 @@ Partial Public Class BRANOVO_Lease
         If IsNumeric(Tx36.Text) Then
 
             ' SD is assigned only here, so a rejected entry keeps the previous deposit amount.
-            SD = Val(Tx36.Text)
+            SD = CDbl(Tx36.Text)
             Tx36.MaxLength = 12
-            Tx36.Text = Format(Val(Tx36.Text), "#,###,##0.00")
+            Tx36.Text = Format(CDbl(Tx36.Text), "#,###,##0.00")
             Tx36.ForeColor = Color.Black
 
         Else
@@ -204,7 +204,7 @@ Partial Public Class BRANOVO_Lease
 
     Private Sub Tx37_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx37.Enter
         Tx37.ForeColor = Color.Blue
-        Tx37.Text = Format(Val(Tx37.Text), "######0.00")
+        Tx37.Text = Format(Val(Replace(Tx37.Text, ",", "")), "######0.00")
         Tx37.MaxLength = 10
         Tx37.SelectionStart = 0
         Tx37.SelectionLength = Len(Tx37.Text)
@@ -233,9 +233,9 @@ Partial Public Class BRANOVO_Lease
         If IsNumeric(Tx37.Text) Then
 
             ' FRP takes the plain number; the grouped text that follows is display only.
-            FRP = Val(Tx37.Text)
+            FRP = CDbl(Tx37.Text)
             Tx37.MaxLength = 12
-            Tx37.Text = Format(Val(Tx37.Text), "#,###,##0.00")
+            Tx37.Text = Format(CDbl(Tx37.Text), "#,###,##0.00")
             Tx37.ForeColor = Color.Black
 
         Else

@@ -37,7 +37,7 @@ Partial Public Class BRANOVO_Lease
         ' Shows the amount without thousands separators while it is being edited, for example
         ' "250" becomes "250.00". MaxLength 10 is enough for seven integer digits, the point and
         ' two decimals.
-        Tx49.Text = Format(Val(Tx49.Text), "######0.00")
+        Tx49.Text = Format(Val(Replace(Tx49.Text, ",", "")), "######0.00")
         Tx49.MaxLength = 10
 
         ' Selects the whole value, so typing replaces it instead of adding to it.
@@ -76,11 +76,11 @@ Partial Public Class BRANOVO_Lease
         If IsNumeric(Tx49.Text) Then
             ' HUD keeps the plain numeric value, and the box shows the grouped display form. For
             ' example "1234.5" sets HUD to 1234.5 and shows "1,234.50".
-            HUD = Val(Tx49.Text)
+            HUD = CDbl(Tx49.Text)
             ' MaxLength is raised to 12 because the grouped form is longer than the edit form:
             ' "1,234,567.89" has 12 characters.
             Tx49.MaxLength = 12
-            Tx49.Text = Format(Val(Tx49.Text), "#,###,##0.00")
+            Tx49.Text = Format(CDbl(Tx49.Text), "#,###,##0.00")
             Tx49.ForeColor = Color.Black
         Else
             MsgBox("HUD Assistance must be numeric!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, " Entry Validation ...")

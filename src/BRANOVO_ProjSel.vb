@@ -115,7 +115,7 @@ Public Class BRANOVO_ProjSel
         Me.Cursor = Cursors.WaitCursor
         If ListBox1.SelectedItems.Count > 0 Then
             ' Trim removes the column padding, and the text converts implicitly to Double.
-            Sel_ID = Trim(Mid(ListBox1.Text, 98, 20))
+            Sel_ID = Trim(Mid(ListBox1.Text, 99, 20))
             ' The tenant is kept only when the same project is picked again. If Proj_ID is 5 and 5
             ' is chosen, Tnt_ID stays. If 7 is chosen, Tnt_ID becomes 0.
             If Sel_ID <> Proj_ID Then
@@ -136,8 +136,10 @@ Public Class BRANOVO_ProjSel
     End Sub
 
     Private Sub Cmd_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Cancel.Click
-        ' Cmd_Edit sets Proj_ID without OK, so Cancel puts back Old_ID to undo that.
+        ' Cmd_Edit sets Proj_ID and loads that project without OK, so Cancel puts back Old_ID
+        ' and its project values to undo that.
         Proj_ID = Old_ID
+        Call Load_Info()
         Close()
     End Sub
 
@@ -148,7 +150,7 @@ Public Class BRANOVO_ProjSel
         If ListBox1.SelectedItems.Count > 0 Then
             ' Unlike OK, this does not reset Tnt_ID and leaves the dialog open. The list is not
             ' reloaded after editing.
-            Proj_ID = Trim(Mid(ListBox1.Text, 98, 20))
+            Proj_ID = Trim(Mid(ListBox1.Text, 99, 20))
             Call Load_Info()
             BRANOVO_ProjInfo.ShowDialog()
         Else
@@ -177,7 +179,7 @@ Public Class BRANOVO_ProjSel
         End If
         '
         Me.Cursor = Cursors.WaitCursor
-        Sel_ID = Trim(Mid(ListBox1.Text, 98, 20))
+        Sel_ID = Trim(Mid(ListBox1.Text, 99, 20))
         If Sel_ID <> Proj_ID Then
             Tnt_ID = 0.0
         End If

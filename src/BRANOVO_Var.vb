@@ -236,6 +236,7 @@ Module BRANOVO_Var
     '======================
     '=======================
     Sub Clr_Proj_Var()
+        Proj_Name = ""
         FHA = ""
         P_Add = ""
         P_CSZ = ""

@@ -56,6 +56,7 @@ Public Class DataTests
                    Assert.Equal({"Smith|NA|Old Manager"}, Sql("PROJECTINFO.MDB", "Select Landlord || '|' || Land_Address || '|' || Manager From Proj"))
                    ' Cancel in the project list puts back the project that was selected before.
                    Assert.Equal(0.0, Proj_ID)
+                   Assert.Equal({"", ""}, {Proj_Name, Land_Name})
                End Sub)
     End Sub
 

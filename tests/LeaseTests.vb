@@ -54,6 +54,13 @@ Public Class LeaseTests
                    Type(F.Tx30, "1234.5", F.Tx31)
                    Assert.Equal(1234.5, Bas)
                    Assert.Equal("1,234.50", F.Tx30.Text)
+                   ' Going back into the box and on again keeps the grouped amount.
+                   F.Tx30.Focus()
+                   Assert.Equal("1234.50", F.Tx30.Text)
+                   F.Tx31.Focus()
+                   Assert.Equal(1234.5, Bas)
+                   Type(F.Tx36, "1,500", F.Tx37)
+                   Assert.Equal(1500.0, SD)
 
                    Dim Told As Func(Of String) = AnswerMessage(" Entry Validation ...")
                    Type(F.Tx30, "12a", F.Tx31)
@@ -188,6 +195,18 @@ Public Class LeaseTests
                    Assert.Equal({"Ann Smith", "Head", "12 Oak Lane", "03/01/2027", "Bo Smith", "Dependent", "Cy Smith"},
                                 {F.Tx3.Text, F.Tx5.Text, F.Tx2.Text, F.Tx28.Text, F.Tx6.Text, F.Tx8.Text, F.Tx9.Text})
                    Assert.Equal(850.0, FRP)
+
+                   ' A lone member takes the first free slot, after the co-head when there is one.
+                   Fields(32) = "Bo Smith"
+                   File.WriteAllText(Export, String.Join("~~", Fields) & "~~")
+                   Clr_Tnt_Var()
+                   Import.GetMethod("Read_File", Flags).Invoke(Nothing, Nothing)
+                   Assert.Equal({"Bo Smith", "Dependent", ""}, {Tnt2, Tnt2_RHead, Tnt3})
+                   Fields(50) = "Di Smith"
+                   File.WriteAllText(Export, String.Join("~~", Fields) & "~~")
+                   Clr_Tnt_Var()
+                   Import.GetMethod("Read_File", Flags).Invoke(Nothing, Nothing)
+                   Assert.Equal({"Di Smith", "(Co)Head", "Bo Smith", "Dependent", ""}, {Tnt2, Tnt2_RHead, Tnt3, Tnt3_RHead, Tnt4})
                End Sub)
     End Sub
 
