@@ -356,9 +356,7 @@ Partial Public Class BRANOVO_Lease
                 Tx39.MaxLength = 10
                 Tx39.ForeColor = Color.Black
                 MsgBox("Member #9 - Name must be filled In!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, " Entry Validation ...")
-                ' For slots 9 and 10 the pairing changes: the date box Tx39 sends focus to Tx40,
-                ' and Tx42 sends it to Tx41.
-                Tx40.Focus()
+                Tx38.Focus()
                 MonthCalendar1.Visible = False
                 Exit Sub
             End If

@@ -67,45 +67,46 @@ Public Class BRANOVO_ProjSel
         Call Clr_Proj_Var()
         '
         Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
-        Dim sysDBConnection As New Data.OleDb.OleDbConnection(Sql)
-        Sql = "Select * From [Proj]"
-        ' OLE DB binds "?" by position, so the name "@ID" is ignored and only the order of added
-        ' parameters matters.
-        Sql = Sql & "Where ID = ? "
-        Dim SysDBCmd As New Data.OleDb.OleDbCommand(Sql, sysDBConnection)
-        ' Load_Info has no Try, so database errors go to the calling handler.
-        SysDBCmd.Parameters.AddWithValue("@ID", Proj_ID)
-        sysDBConnection.Open()
-        Dim dbReader As Data.OleDb.OleDbDataReader = SysDBCmd.ExecuteReader(CommandBehavior.CloseConnection)
-        '
-        ' Proj Load 
-        '
-        If dbReader.Read() Then
-            Proj_Name = dbReader("P_Nm").ToString
-            P_Add = dbReader("P_Addr").ToString
-            P_CSZ = dbReader("P_CSZ").ToString
-            Land_Name = dbReader("Landlord").ToString
-            Land_Add = dbReader("Land_Address")
-            Land_CSZ = dbReader("Land_CSZ")
-            Emerg_Fon = dbReader("Emerg_Cont_Fon")
-            G_Add = dbReader("Goto_Address")
-            Manager = dbReader("Manager")
-            Man_Add = dbReader("Manager_Address")
-            Per_Prop = dbReader("Personal_Property")
-            Land_Serv = dbReader("Landlord_Services")
-            Land_Util = dbReader("Landlord_Utilities")
-            Late_Pay = dbReader("Late_Payment")
-            Res_Util = dbReader("Resident_Utilities")
-            Util_Sep = dbReader("Utilities_Sep")
-            Util_All = dbReader("Utilities_All")
-            Opt1 = dbReader("Opt1")
-            Opt2 = dbReader("Opt2")
-            Opt3 = dbReader("Opt3")
-            Opt4 = dbReader("Opt4")
-            FHA = dbReader("FHA")
+        Using sysDBConnection As New Data.OleDb.OleDbConnection(Sql)
+            Sql = "Select * From [Proj]"
+            ' OLE DB binds "?" by position, so the name "@ID" is ignored and only the order of added
+            ' parameters matters.
+            Sql = Sql & "Where ID = ? "
+            Dim SysDBCmd As New Data.OleDb.OleDbCommand(Sql, sysDBConnection)
+            ' Load_Info has no Try, so database errors go to the calling handler.
+            SysDBCmd.Parameters.AddWithValue("@ID", Proj_ID)
+            sysDBConnection.Open()
+            Dim dbReader As Data.OleDb.OleDbDataReader = SysDBCmd.ExecuteReader(CommandBehavior.CloseConnection)
             '
-        End If
-        sysDBConnection.Close()
+            ' Proj Load 
+            '
+            If dbReader.Read() Then
+                Proj_Name = dbReader("P_Nm").ToString
+                P_Add = dbReader("P_Addr").ToString
+                P_CSZ = dbReader("P_CSZ").ToString
+                Land_Name = dbReader("Landlord").ToString
+                Land_Add = dbReader("Land_Address")
+                Land_CSZ = dbReader("Land_CSZ")
+                Emerg_Fon = dbReader("Emerg_Cont_Fon")
+                G_Add = dbReader("Goto_Address")
+                Manager = dbReader("Manager")
+                Man_Add = dbReader("Manager_Address")
+                Per_Prop = dbReader("Personal_Property")
+                Land_Serv = dbReader("Landlord_Services")
+                Land_Util = dbReader("Landlord_Utilities")
+                Late_Pay = dbReader("Late_Payment")
+                Res_Util = dbReader("Resident_Utilities")
+                Util_Sep = dbReader("Utilities_Sep")
+                Util_All = dbReader("Utilities_All")
+                Opt1 = dbReader("Opt1")
+                Opt2 = dbReader("Opt2")
+                Opt3 = dbReader("Opt3")
+                Opt4 = dbReader("Opt4")
+                FHA = dbReader("FHA")
+                '
+            End If
+            sysDBConnection.Close()
+        End Using
     End Sub
 
     Private Sub Cmd_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_OK.Click

@@ -135,10 +135,10 @@ Public Class BRANOVO_Prt
                 End If
             End If
 
-            ' If Save_Report_Data fails, it shows the error in a message box and returns normally,
-            ' so Print_Reports still runs against whatever file Rpt_MDB then names.
+            ' If Save_Report_Data fails, it shows the error in a message box and sets Cncl to 1,
+            ' so no report is output from a copy that lacks the current lease.
             Call Save_Report_Data()
-            Call Print_Reports()
+            If Cncl = 0 Then Call Print_Reports()
         End If
     End Sub
 
@@ -239,6 +239,7 @@ Public Class BRANOVO_Prt
         Src_Nme = App_Path & "\Lse_Data.M03"
         Rpt_MDB = App_Path & "\" & Tm_Nme & ".MDB"
         FileCopy(Src_Nme, Rpt_MDB)
+        Cncl = 0
         Try
             ' Sql is reused here, first as the Jet connection string for the copy (with the
             ' database password) and then as the query text.
@@ -370,9 +371,9 @@ Public Class BRANOVO_Prt
             End Using
 
         Catch ex As Exception
-            ' Errors are only shown to the user; the method still returns normally to
-            ' Cmd_Print_Click.
+            ' Errors are shown to the user, and Cncl tells Cmd_Print_Click not to output.
             MsgBox("Save_Report_Data " & ex.Message)
+            Cncl = 1
         End Try
     End Sub
 

@@ -55,7 +55,7 @@ Public Class BRANOVO_TntSel
 
             ' MsgBox returns a MsgBoxResult, which fits in the Byte and is compared with
             ' MsgBoxResult.Yes below; answering No leaves the list and database untouched.
-            i = MsgBox("Are you sure you want to delete this entry?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, " Delete ...")
+            i = MsgBox("Are you sure you want to delete this entry?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, " Delete ...")
 
             If i = MsgBoxResult.Yes Then
                 ' Takes characters 58 to 72 of the row. Set_Screen places the ID field at column
@@ -67,11 +67,11 @@ Public Class BRANOVO_TntSel
                 Delete_Entry()
 
                 ' Rebuilds the list so the removed tenant disappears. Delete_Entry catches and
-                ' shows its own errors and always returns here, so this and the message below run
-                ' in every case.
+                ' shows its own errors and sets Cncl to 1, so the message below runs only when the
+                ' tenant was deleted.
                 Set_Screen()
 
-                MsgBox("Tenant has been Successfully Deleted!", MsgBoxStyle.Information, " Tenant Selection ...")
+                If BRANOVO_Var.Cncl = 0 Then MsgBox("Tenant has been Successfully Deleted!", MsgBoxStyle.Information, " Tenant Selection ...")
 
                 Cursor = Cursors.Default
             End If
@@ -152,46 +152,47 @@ Public Class BRANOVO_TntSel
             ssql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & BRANOVO_Var.App_Path & "\WICARHTNTINFO.MDB;" & _
                                          "Jet OLEDB:Database Password=DB_PASSWORD;"
 
-            Dim MyConnection As OleDbConnection = New OleDbConnection(ssql)
+            Using MyConnection As OleDbConnection = New OleDbConnection(ssql)
 
-            ssql = "Select * From [Tnt_Info] "
-            ' The single ? is bound by position to Proj_ID. OLE DB ignores the name given to
-            ' AddWithValue, so only the order of the calls matters.
-            ssql = ssql + "Where Proj_ID = ? "
-            ssql = ssql + "Order by Unit_No ASC "
+                ssql = "Select * From [Tnt_Info] "
+                ' The single ? is bound by position to Proj_ID. OLE DB ignores the name given to
+                ' AddWithValue, so only the order of the calls matters.
+                ssql = ssql + "Where Proj_ID = ? "
+                ssql = ssql + "Order by Unit_No ASC "
 
-            Dim MyCommand As OleDbCommand = New OleDbCommand(ssql, MyConnection)
-            MyCommand.Parameters.AddWithValue("?", BRANOVO_Var.Proj_ID)
-            MyConnection.Open()
-            ' CloseConnection ties the connection to the reader; the explicit Close after the loop
-            ' ends both.
-            Dim MyReader As OleDbDataReader = MyCommand.ExecuteReader(CommandBehavior.CloseConnection)
+                Dim MyCommand As OleDbCommand = New OleDbCommand(ssql, MyConnection)
+                MyCommand.Parameters.AddWithValue("?", BRANOVO_Var.Proj_ID)
+                MyConnection.Open()
+                ' CloseConnection ties the connection to the reader; the explicit Close after the loop
+                ' ends both.
+                Dim MyReader As OleDbDataReader = MyCommand.ExecuteReader(CommandBehavior.CloseConnection)
 
-            While MyReader.Read()
+                While MyReader.Read()
 
-                ' Tnt_ID and R_Lease_Eff are assigned to strings without ToString, so a DBNull in
-                ' either column raises an exception. That exception ends the loop at the catch,
-                ' and the rows already added stay in the list.
-                T_Tnt_ID = MyReader("Tnt_ID")
+                    ' Tnt_ID and R_Lease_Eff are assigned to strings without ToString, so a DBNull in
+                    ' either column raises an exception. That exception ends the loop at the catch,
+                    ' and the rows already added stay in the list.
+                    T_Tnt_ID = MyReader("Tnt_ID")
 
-                T_Unit_No = MyReader("Unit_No").ToString()
-                T_Tnt1 = MyReader("Tnt1").ToString()
-                T_R_Lease_Eff = MyReader("R_Lease_Eff")
-                ' Cuts the digits at positions 1-2, 3-4 and 5-8, so 03152021 becomes 03/15/2021.
-                T_R_Lease_Eff = Mid(T_R_Lease_Eff, 1, 2) & "/" & Mid(T_R_Lease_Eff, 3, 2) & "/" & Mid(T_R_Lease_Eff, 5, 4)
-                ' The widths 12, 31, 15 and 20 give columns 1-12, 13-43, 44-58 and 59-78. Longer
-                ' values are truncated, which keeps the ID at a fixed offset for the Mid(..., 58,
-                ' 15) calls, and ListBox1 uses the fixed-width Courier New font so the columns
-                ' line up on screen.
-                T_Unit_No = Mid(T_Unit_No & Y, 1, 12)
-                T_Tnt1 = Mid(T_Tnt1 & Y, 1, 31)
-                T_R_Lease_Eff = Mid(T_R_Lease_Eff & Y, 1, 15)
-                T_Tnt_ID = Mid(T_Tnt_ID & Y, 1, 20)
+                    T_Unit_No = MyReader("Unit_No").ToString()
+                    T_Tnt1 = MyReader("Tnt1").ToString()
+                    T_R_Lease_Eff = MyReader("R_Lease_Eff")
+                    ' Cuts the digits at positions 1-2, 3-4 and 5-8, so 03152021 becomes 03/15/2021.
+                    T_R_Lease_Eff = Mid(T_R_Lease_Eff, 1, 2) & "/" & Mid(T_R_Lease_Eff, 3, 2) & "/" & Mid(T_R_Lease_Eff, 5, 4)
+                    ' The widths 12, 31, 15 and 20 give columns 1-12, 13-43, 44-58 and 59-78. Longer
+                    ' values are truncated, which keeps the ID at a fixed offset for the Mid(..., 58,
+                    ' 15) calls, and ListBox1 uses the fixed-width Courier New font so the columns
+                    ' line up on screen.
+                    T_Unit_No = Mid(T_Unit_No & Y, 1, 12)
+                    T_Tnt1 = Mid(T_Tnt1 & Y, 1, 31)
+                    T_R_Lease_Eff = Mid(T_R_Lease_Eff & Y, 1, 15)
+                    T_Tnt_ID = Mid(T_Tnt_ID & Y, 1, 20)
 
-                ListBox1.Items.Add(T_Unit_No & T_Tnt1 & T_R_Lease_Eff & T_Tnt_ID)
+                    ListBox1.Items.Add(T_Unit_No & T_Tnt1 & T_R_Lease_Eff & T_Tnt_ID)
 
-            End While
-            MyConnection.Close()
+                End While
+                MyConnection.Close()
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -210,99 +211,100 @@ Public Class BRANOVO_TntSel
             ssql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & BRANOVO_Var.App_Path & "\WICARHTNTINFO.MDB;" & _
                                  "Jet OLEDB:Database Password=DB_PASSWORD;"
 
-            Dim MyConnection As OleDbConnection = New OleDbConnection(ssql)
+            Using MyConnection As OleDbConnection = New OleDbConnection(ssql)
 
-            ssql = "Select * From [Tnt_Info] "
-            ssql = ssql + "Where Proj_ID = ? "
-            ' There are two positional ? parameters, bound below in the same order: Proj_ID first,
-            ' then Tnt_ID.
-            ssql = ssql + "And Tnt_ID = ? "
+                ssql = "Select * From [Tnt_Info] "
+                ssql = ssql + "Where Proj_ID = ? "
+                ' There are two positional ? parameters, bound below in the same order: Proj_ID first,
+                ' then Tnt_ID.
+                ssql = ssql + "And Tnt_ID = ? "
 
-            Dim MyCommand As OleDbCommand = New OleDbCommand(ssql, MyConnection)
-            MyCommand.Parameters.AddWithValue("?", BRANOVO_Var.Proj_ID)
-            MyCommand.Parameters.AddWithValue("?", BRANOVO_Var.Tnt_ID)
-            MyConnection.Open()
-            Dim MyReader As OleDbDataReader = MyCommand.ExecuteReader(CommandBehavior.CloseConnection)
+                Dim MyCommand As OleDbCommand = New OleDbCommand(ssql, MyConnection)
+                MyCommand.Parameters.AddWithValue("?", BRANOVO_Var.Proj_ID)
+                MyCommand.Parameters.AddWithValue("?", BRANOVO_Var.Tnt_ID)
+                MyConnection.Open()
+                Dim MyReader As OleDbDataReader = MyCommand.ExecuteReader(CommandBehavior.CloseConnection)
 
-            ' Only the first matching row is read; when nothing matches, no BRANOVO_Var value
-            ' changes.
-            If MyReader.Read() Then
+                ' Only the first matching row is read; when nothing matches, no BRANOVO_Var value
+                ' changes.
+                If MyReader.Read() Then
 
-                BRANOVO_Var.Unit_No = MyReader("Unit_No").ToString()
-                BRANOVO_Var.Unit_Add = MyReader("Unit_Add").ToString()
-                BRANOVO_Var.Tnt1 = MyReader("Tnt1").ToString()
-                ' Numeric columns go through Val, which parses the leading number of their text
-                ' and gives 0 for text that doesn't start with one; for example 12.5 stays 12.5
-                ' and abc becomes 0.
-                BRANOVO_Var.Tnt1A = Val(MyReader("Tnt1A"))
-                BRANOVO_Var.Tnt1_BD = MyReader("Tnt1_BD").ToString()
-                BRANOVO_Var.Tnt1_RHead = MyReader("Tnt1_RHead").ToString()
-                BRANOVO_Var.Tnt2 = MyReader("Tnt2").ToString()
-                BRANOVO_Var.Tnt2A = Val(MyReader("Tnt2A"))
-                BRANOVO_Var.Tnt2_BD = MyReader("Tnt2_BD").ToString()
-                BRANOVO_Var.Tnt2_RHead = MyReader("Tnt2_RHead").ToString()
-                BRANOVO_Var.Tnt3 = MyReader("Tnt3").ToString()
-                BRANOVO_Var.Tnt3A = Val(MyReader("Tnt3A"))
-                BRANOVO_Var.Tnt3_BD = MyReader("Tnt3_BD").ToString()
-                BRANOVO_Var.Tnt3_RHead = MyReader("Tnt3_RHead").ToString()
-                BRANOVO_Var.Tnt4 = MyReader("Tnt4").ToString()
-                BRANOVO_Var.Tnt4A = Val(MyReader("Tnt4A"))
-                BRANOVO_Var.Tnt4_BD = MyReader("Tnt4_BD").ToString()
-                BRANOVO_Var.Tnt4_RHead = MyReader("Tnt4_RHead").ToString()
-                BRANOVO_Var.Tnt5 = MyReader("Tnt5").ToString()
-                BRANOVO_Var.Tnt5A = Val(MyReader("Tnt5A"))
-                BRANOVO_Var.Tnt5_BD = MyReader("Tnt5_BD").ToString()
-                BRANOVO_Var.Tnt5_RHead = MyReader("Tnt5_RHead").ToString()
-                BRANOVO_Var.Tnt6 = MyReader("Tnt6").ToString()
-                BRANOVO_Var.Tnt6A = Val(MyReader("Tnt6A"))
-                BRANOVO_Var.Tnt6_BD = MyReader("Tnt6_BD").ToString()
-                BRANOVO_Var.Tnt6_RHead = MyReader("Tnt6_RHead").ToString()
-                BRANOVO_Var.Tnt7 = MyReader("Tnt7").ToString()
-                BRANOVO_Var.Tnt7A = Val(MyReader("Tnt7A"))
-                BRANOVO_Var.Tnt7_BD = MyReader("Tnt7_BD").ToString()
-                BRANOVO_Var.Tnt7_RHead = MyReader("Tnt7_RHead").ToString()
-                BRANOVO_Var.Tnt8 = MyReader("Tnt8").ToString()
-                BRANOVO_Var.Tnt8A = Val(MyReader("Tnt8A"))
-                BRANOVO_Var.Tnt8_BD = MyReader("Tnt8_BD").ToString()
-                BRANOVO_Var.Tnt8_RHead = MyReader("Tnt8_RHead").ToString()
-                BRANOVO_Var.Tnt9 = MyReader("Tnt9").ToString()
-                BRANOVO_Var.Tnt9A = Val(MyReader("Tnt9A"))
-                BRANOVO_Var.Tnt9_BD = MyReader("Tnt9_BD").ToString()
-                BRANOVO_Var.Tnt9_RHead = MyReader("Tnt9_RHead").ToString()
-                BRANOVO_Var.Tnt10 = MyReader("Tnt10").ToString()
-                BRANOVO_Var.Tnt10A = Val(MyReader("Tnt10A"))
-                BRANOVO_Var.Tnt10_BD = MyReader("Tnt10_BD").ToString()
-                BRANOVO_Var.Tnt10_RHead = MyReader("Tnt10_RHead").ToString()
-                ' From here on the column and global names differ. Lease_Enter_Dt feeds Entr_Dt,
-                ' and the A_ and R_ Lease_Eff and Lease_End columns feed AEff, AEnd, REff and
-                ' REnd_Dt. MTR feeds MTP, Parking and Parking_Space feed Park and Park_no, and
-                ' Ver_No feeds L_Ver.
-                BRANOVO_Var.Entr_Dt = MyReader("Lease_Enter_Dt").ToString()
-                BRANOVO_Var.AEff_Dt = MyReader("A_Lease_Eff").ToString()
-                BRANOVO_Var.AEnd_Dt = MyReader("A_Lease_End").ToString()
-                BRANOVO_Var.REff_Dt = MyReader("R_Lease_Eff").ToString()
-                BRANOVO_Var.REnd_Dt = MyReader("R_Lease_End").ToString()
-                BRANOVO_Var.MI_Dt = MyReader("MI_Date").ToString()
-                BRANOVO_Var.FRP = Val(MyReader("FRP"))
-                BRANOVO_Var.LRP = Val(MyReader("LRP"))
-                BRANOVO_Var.MTP = Val(MyReader("MTR"))
-                BRANOVO_Var.HUD = Val(MyReader("HUD"))
-                BRANOVO_Var.SD = Val(MyReader("SD"))
-                BRANOVO_Var.Bas = Val(MyReader("Bas"))
-                BRANOVO_Var.Note_Rate = Val(MyReader("Note_Rate"))
-                BRANOVO_Var.UA = Val(MyReader("UA"))
-                BRANOVO_Var.AC_Elec = Val(MyReader("AC_Elec"))
-                BRANOVO_Var.Park = Val(MyReader("Parking"))
-                BRANOVO_Var.Park_no = MyReader("Parking_Space").ToString()
-                BRANOVO_Var.Storage = MyReader("Storage").ToString()
-                BRANOVO_Var.L_Ver = Val(MyReader("Ver_No"))
+                    BRANOVO_Var.Unit_No = MyReader("Unit_No").ToString()
+                    BRANOVO_Var.Unit_Add = MyReader("Unit_Add").ToString()
+                    BRANOVO_Var.Tnt1 = MyReader("Tnt1").ToString()
+                    ' Numeric columns go through Val, which parses the leading number of their text
+                    ' and gives 0 for text that doesn't start with one; for example 12.5 stays 12.5
+                    ' and abc becomes 0.
+                    BRANOVO_Var.Tnt1A = Val(MyReader("Tnt1A"))
+                    BRANOVO_Var.Tnt1_BD = MyReader("Tnt1_BD").ToString()
+                    BRANOVO_Var.Tnt1_RHead = MyReader("Tnt1_RHead").ToString()
+                    BRANOVO_Var.Tnt2 = MyReader("Tnt2").ToString()
+                    BRANOVO_Var.Tnt2A = Val(MyReader("Tnt2A"))
+                    BRANOVO_Var.Tnt2_BD = MyReader("Tnt2_BD").ToString()
+                    BRANOVO_Var.Tnt2_RHead = MyReader("Tnt2_RHead").ToString()
+                    BRANOVO_Var.Tnt3 = MyReader("Tnt3").ToString()
+                    BRANOVO_Var.Tnt3A = Val(MyReader("Tnt3A"))
+                    BRANOVO_Var.Tnt3_BD = MyReader("Tnt3_BD").ToString()
+                    BRANOVO_Var.Tnt3_RHead = MyReader("Tnt3_RHead").ToString()
+                    BRANOVO_Var.Tnt4 = MyReader("Tnt4").ToString()
+                    BRANOVO_Var.Tnt4A = Val(MyReader("Tnt4A"))
+                    BRANOVO_Var.Tnt4_BD = MyReader("Tnt4_BD").ToString()
+                    BRANOVO_Var.Tnt4_RHead = MyReader("Tnt4_RHead").ToString()
+                    BRANOVO_Var.Tnt5 = MyReader("Tnt5").ToString()
+                    BRANOVO_Var.Tnt5A = Val(MyReader("Tnt5A"))
+                    BRANOVO_Var.Tnt5_BD = MyReader("Tnt5_BD").ToString()
+                    BRANOVO_Var.Tnt5_RHead = MyReader("Tnt5_RHead").ToString()
+                    BRANOVO_Var.Tnt6 = MyReader("Tnt6").ToString()
+                    BRANOVO_Var.Tnt6A = Val(MyReader("Tnt6A"))
+                    BRANOVO_Var.Tnt6_BD = MyReader("Tnt6_BD").ToString()
+                    BRANOVO_Var.Tnt6_RHead = MyReader("Tnt6_RHead").ToString()
+                    BRANOVO_Var.Tnt7 = MyReader("Tnt7").ToString()
+                    BRANOVO_Var.Tnt7A = Val(MyReader("Tnt7A"))
+                    BRANOVO_Var.Tnt7_BD = MyReader("Tnt7_BD").ToString()
+                    BRANOVO_Var.Tnt7_RHead = MyReader("Tnt7_RHead").ToString()
+                    BRANOVO_Var.Tnt8 = MyReader("Tnt8").ToString()
+                    BRANOVO_Var.Tnt8A = Val(MyReader("Tnt8A"))
+                    BRANOVO_Var.Tnt8_BD = MyReader("Tnt8_BD").ToString()
+                    BRANOVO_Var.Tnt8_RHead = MyReader("Tnt8_RHead").ToString()
+                    BRANOVO_Var.Tnt9 = MyReader("Tnt9").ToString()
+                    BRANOVO_Var.Tnt9A = Val(MyReader("Tnt9A"))
+                    BRANOVO_Var.Tnt9_BD = MyReader("Tnt9_BD").ToString()
+                    BRANOVO_Var.Tnt9_RHead = MyReader("Tnt9_RHead").ToString()
+                    BRANOVO_Var.Tnt10 = MyReader("Tnt10").ToString()
+                    BRANOVO_Var.Tnt10A = Val(MyReader("Tnt10A"))
+                    BRANOVO_Var.Tnt10_BD = MyReader("Tnt10_BD").ToString()
+                    BRANOVO_Var.Tnt10_RHead = MyReader("Tnt10_RHead").ToString()
+                    ' From here on the column and global names differ. Lease_Enter_Dt feeds Entr_Dt,
+                    ' and the A_ and R_ Lease_Eff and Lease_End columns feed AEff, AEnd, REff and
+                    ' REnd_Dt. MTR feeds MTP, Parking and Parking_Space feed Park and Park_no, and
+                    ' Ver_No feeds L_Ver.
+                    BRANOVO_Var.Entr_Dt = MyReader("Lease_Enter_Dt").ToString()
+                    BRANOVO_Var.AEff_Dt = MyReader("A_Lease_Eff").ToString()
+                    BRANOVO_Var.AEnd_Dt = MyReader("A_Lease_End").ToString()
+                    BRANOVO_Var.REff_Dt = MyReader("R_Lease_Eff").ToString()
+                    BRANOVO_Var.REnd_Dt = MyReader("R_Lease_End").ToString()
+                    BRANOVO_Var.MI_Dt = MyReader("MI_Date").ToString()
+                    BRANOVO_Var.FRP = Val(MyReader("FRP"))
+                    BRANOVO_Var.LRP = Val(MyReader("LRP"))
+                    BRANOVO_Var.MTP = Val(MyReader("MTR"))
+                    BRANOVO_Var.HUD = Val(MyReader("HUD"))
+                    BRANOVO_Var.SD = Val(MyReader("SD"))
+                    BRANOVO_Var.Bas = Val(MyReader("Bas"))
+                    BRANOVO_Var.Note_Rate = Val(MyReader("Note_Rate"))
+                    BRANOVO_Var.UA = Val(MyReader("UA"))
+                    BRANOVO_Var.AC_Elec = Val(MyReader("AC_Elec"))
+                    BRANOVO_Var.Park = Val(MyReader("Parking"))
+                    BRANOVO_Var.Park_no = MyReader("Parking_Space").ToString()
+                    BRANOVO_Var.Storage = MyReader("Storage").ToString()
+                    BRANOVO_Var.L_Ver = Val(MyReader("Ver_No"))
 
-                ' Each loaded value is also copied to its T_-prefixed twin, so right after loading
-                ' both sets of globals are equal.
-                BRANOVO_Var.Set_T_Tnt_Var()
+                    ' Each loaded value is also copied to its T_-prefixed twin, so right after loading
+                    ' both sets of globals are equal.
+                    BRANOVO_Var.Set_T_Tnt_Var()
 
-            End If
-            MyConnection.Close()
+                End If
+                MyConnection.Close()
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -318,6 +320,7 @@ Public Class BRANOVO_TntSel
     Private Sub Delete_Entry()
         Dim ssql As String
 
+        BRANOVO_Var.Cncl = 0
         Try
             ssql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & BRANOVO_Var.App_Path & "\WICARHTNTINFO.MDB;" & _
                  "Jet OLEDB:Database Password=DB_PASSWORD;"
@@ -362,6 +365,7 @@ Public Class BRANOVO_TntSel
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            BRANOVO_Var.Cncl = 1
         End Try
     End Sub
 

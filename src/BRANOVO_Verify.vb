@@ -132,40 +132,41 @@ Module BRANOVO_Verify
             ' Sql here is the program-wide variable rather than a local, so this method overwrites
             ' whatever another method last left in it.
             Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\" & "PROJECTINFO.MDB;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
-            Dim Conn As New OleDbConnection(Sql)
-            Sql = "Select * From [Proj]"
-            ' Proj_ID is joined into the query text as a bare number, with no quotes around it.
-            Sql = Sql & "Where ID = " & Proj_ID & " "
-            Dim cmd As New OleDb.OleDbCommand(Sql, Conn)
-            Conn.Open()
-            Dim Rdr As OleDb.OleDbDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
-            If Rdr.Read() Then
-                ' The first four fields pass through ToString, so a null column gives an empty
-                ' string; the fields after them are assigned exactly as read.
-                Proj_Name = Rdr("P_Nm").ToString
-                P_Add = Rdr("P_Addr").ToString
-                P_CSZ = Rdr("P_CSZ").ToString
-                Land_Name = Rdr("Landlord").ToString
-                Land_Add = Rdr("Land_Address")
-                Land_CSZ = Rdr("Land_CSZ")
-                Emerg_Fon = Rdr("Emerg_Cont_Fon")
-                G_Add = Rdr("Goto_Address")
-                Manager = Rdr("Manager")
-                Man_Add = Rdr("Manager_Address")
-                Per_Prop = Rdr("Personal_Property")
-                Land_Serv = Rdr("Landlord_Services")
-                Land_Util = Rdr("Landlord_Utilities")
-                Late_Pay = Rdr("Late_Payment")
-                Res_Util = Rdr("Resident_Utilities")
-                Util_Sep = Rdr("Utilities_Sep")
-                Util_All = Rdr("Utilities_All")
-                Opt1 = Rdr("Opt1")
-                Opt2 = Rdr("Opt2")
-                Opt3 = Rdr("Opt3")
-                Opt4 = Rdr("Opt4")
-                FHA = Rdr("FHA")
-            End If
-            Conn.Close()
+            Using Conn As New OleDbConnection(Sql)
+                Sql = "Select * From [Proj]"
+                ' Proj_ID is joined into the query text as a bare number, with no quotes around it.
+                Sql = Sql & "Where ID = " & Proj_ID & " "
+                Dim cmd As New OleDb.OleDbCommand(Sql, Conn)
+                Conn.Open()
+                Dim Rdr As OleDb.OleDbDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+                If Rdr.Read() Then
+                    ' The first four fields pass through ToString, so a null column gives an empty
+                    ' string; the fields after them are assigned exactly as read.
+                    Proj_Name = Rdr("P_Nm").ToString
+                    P_Add = Rdr("P_Addr").ToString
+                    P_CSZ = Rdr("P_CSZ").ToString
+                    Land_Name = Rdr("Landlord").ToString
+                    Land_Add = Rdr("Land_Address")
+                    Land_CSZ = Rdr("Land_CSZ")
+                    Emerg_Fon = Rdr("Emerg_Cont_Fon")
+                    G_Add = Rdr("Goto_Address")
+                    Manager = Rdr("Manager")
+                    Man_Add = Rdr("Manager_Address")
+                    Per_Prop = Rdr("Personal_Property")
+                    Land_Serv = Rdr("Landlord_Services")
+                    Land_Util = Rdr("Landlord_Utilities")
+                    Late_Pay = Rdr("Late_Payment")
+                    Res_Util = Rdr("Resident_Utilities")
+                    Util_Sep = Rdr("Utilities_Sep")
+                    Util_All = Rdr("Utilities_All")
+                    Opt1 = Rdr("Opt1")
+                    Opt2 = Rdr("Opt2")
+                    Opt3 = Rdr("Opt3")
+                    Opt4 = Rdr("Opt4")
+                    FHA = Rdr("FHA")
+                End If
+                Conn.Close()
+            End Using
         Catch ex As Exception
             ' The method name prefixes the message so the user can tell which load failed; no flag
             ' is set.
