@@ -97,7 +97,7 @@ Partial Public Class BRANOVO_Lease
         L_Ver = Cbo_RL.SelectedIndex
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_FHA.Click
+    Private Sub Cmd_FHA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_FHA.Click
 
         Import_Tenant()
     End Sub

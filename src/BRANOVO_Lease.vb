@@ -148,8 +148,8 @@ Partial Public Class BRANOVO_Lease
     End Sub
 
     Private Sub HelpTopicsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTopicsToolStripMenuItem.Click
-        Dim aString As String = Replace(App_Path.Trim(), " ", "%20")
-        Process.Start(App_Path & "\HM2GO.EXE", " /P:8811 /T:0 /PRJ:" & aString & "\help\index.html")
+        Dim Pth As String = Replace(App_Path.Trim(), " ", "%20")
+        Process.Start(App_Path & "\HM2GO.EXE", " /P:8811 /T:0 /PRJ:" & Pth & "\help\index.html")
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click

@@ -251,8 +251,8 @@ Public Class BRANOVO_ProjInfo
     ''' other characters are encoded. If the executable is missing, Process.Start throws.
     ''' </summary>
     Private Sub Cmd_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Help.Click
-        Dim PATH As String = Replace(App_Path.Trim, " ", "%20")
-        Process.Start(App_Path & "\HM2GO.EXE", " /P:8811 /T:0 /PRJ:" & PATH & "\help\index.html?help_project_information.HTM")
+        Dim Pth As String = Replace(App_Path.Trim, " ", "%20")
+        Process.Start(App_Path & "\HM2GO.EXE", " /P:8811 /T:0 /PRJ:" & Pth & "\help\index.html?help_project_information.HTM")
     End Sub
 
     ''' <summary>
@@ -348,16 +348,12 @@ Public Class BRANOVO_ProjInfo
     Private Sub Tx3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx3.Validating
         Tx3.ForeColor = Color.Black
     End Sub
-    ''' <summary>
-    ''' The handler names use a different case from the control, which has no effect: VB names are
-    ''' case-insensitive and the wiring comes from the Handles clause.
-    ''' </summary>
-    Private Sub TX4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tx4.Enter
+    Private Sub Tx4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tx4.Enter
         Tx4.ForeColor = Color.Blue
         Tx4.SelectionStart = 0
         Tx4.SelectionLength = Len(Tx4.Text)
     End Sub
-    Private Sub TX4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tx4.KeyDown
+    Private Sub Tx4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tx4.KeyDown
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Return Then
             If Tx5.CanFocus = True Then Tx5.Focus()
         ElseIf e.KeyCode = Keys.Up Then
@@ -366,11 +362,11 @@ Public Class BRANOVO_ProjInfo
             If Tx5.CanFocus = True Then Tx5.Focus()
         End If
     End Sub
-    Private Sub TX4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx4.KeyPress
+    Private Sub Tx4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx4.KeyPress
     End Sub
-    Private Sub TX4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx4.TextChanged
+    Private Sub Tx4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx4.TextChanged
     End Sub
-    Private Sub TX4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx4.Validating
+    Private Sub Tx4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx4.Validating
         Tx4.ForeColor = Color.Black
     End Sub
     Private Sub Tx5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tx5.Enter

@@ -162,11 +162,11 @@ Public Class BRANOVO_ProjSel
     End Sub
 
     Private Sub Cmd_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Help.Click
-        Dim aString As String
+        Dim Pth As String
         '
-        aString = Replace(App_Path.Trim(), " ", "%20")
+        Pth = Replace(App_Path.Trim(), " ", "%20")
         '
-        Process.Start(App_Path & "\HM2GO.EXE", " /P:8811 /T:0 /PRJ:" & aString & "\help\index.html?help_project_selection.HTM")
+        Process.Start(App_Path & "\HM2GO.EXE", " /P:8811 /T:0 /PRJ:" & Pth & "\help\index.html?help_project_selection.HTM")
     End Sub
 
     ''' <summary>

@@ -35,15 +35,15 @@ Public Class BRANOVO_TntSel
     End Sub
 
     Private Sub Cmd_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Help.Click
-        Dim s11 As String
+        Dim Pth As String
 
         ' Only the copy placed in the /PRJ: argument gets its spaces encoded as %20, because it
         ' becomes part of the help URL; for example C:\Rent Tool becomes C:\Rent%20Tool. The
         ' executable path itself is passed unchanged, and the help page name follows the ?.
-        s11 = Replace(BRANOVO_Var.App_Path.Trim, " ", "%20")
+        Pth = Replace(BRANOVO_Var.App_Path.Trim, " ", "%20")
 
         Process.Start(BRANOVO_Var.App_Path & "\HM2GO.EXE" _
-                        , " /P:8811 /T:0 " & "/PRJ:" & s11 & "\help\index.html" & "?" & "help_tenant_selection.HTM")
+                        , " /P:8811 /T:0 " & "/PRJ:" & Pth & "\help\index.html" & "?" & "help_tenant_selection.HTM")
     End Sub
 
     Private Sub Cmd_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Delete.Click
