@@ -206,13 +206,11 @@ Public Class BRANOVO_ProjInfo
             ' The whole Proj table is loaded into memory so that the single matching row can be
             ' found locally.
             ad_Proj.Fill(ds_Proj, "Proj")
-            Dim dM_Proj As New DataTable
-            dM_Proj = ds_Proj.Tables("Proj")
-            Dim dR_Proj As DataRow = dM_Proj.NewRow
+            Dim dM_Proj As DataTable = ds_Proj.Tables("Proj")
             ' Proj_ID must equal the key of an existing row. Find returns Nothing when no row
             ' matches, and the first call on it in the With block then throws
             ' NullReferenceException.
-            dR_Proj = dM_Proj.Rows.Find(Proj_ID)
+            Dim dR_Proj As DataRow = dM_Proj.Rows.Find(Proj_ID)
             ' Column names must match the Proj table exactly; an unknown name throws
             ' ArgumentException. The project name column is never written.
             With dR_Proj

@@ -262,10 +262,8 @@ Public Class BRANOVO_Prt
                 ' so Update writes only the row added below.
                 Acc_Da.Fill(Dat_Set, "Rpt")
 
-                Dim Dat_Tab As New DataTable
-                Dim Dat_Row As DataRow
-                Dat_Tab = Dat_Set.Tables("Rpt")
-                Dat_Row = Dat_Tab.NewRow
+                Dim Dat_Tab As DataTable = Dat_Set.Tables("Rpt")
+                Dim Dat_Row As DataRow = Dat_Tab.NewRow
 
                 ' Each column name must exist in the template's Rpt table, and the reports read
                 ' these same columns. A name missing from the table makes the assignment throw;

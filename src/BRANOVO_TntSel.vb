@@ -344,14 +344,11 @@ Public Class BRANOVO_TntSel
                 da.FillSchema(mydataset, SchemaType.Source, "Tnt_Info")
                 da.Fill(mydataset, "Tnt_Info")
 
-                Dim dt As DataTable = New DataTable
-                dt = mydataset.Tables("Tnt_Info")
-
-                Dim dr As DataRow = dt.NewRow
+                Dim dt As DataTable = mydataset.Tables("Tnt_Info")
 
                 ' Find returns Nothing when no row has this key; the Delete call then throws, and
                 ' the catch reports the error.
-                dr = dt.Rows.Find(T_TntID)
+                Dim dr As DataRow = dt.Rows.Find(T_TntID)
 
                 dr.Delete()
 

@@ -68,8 +68,7 @@ Module BRANOVO_Verify
                 ' The whole table is filled to give the DataTable its column layout for NewRow;
                 ' the rows read here stay unchanged and are not written back.
                 Adp.Fill(ds, "Sys_Info")
-                Dim tbl As New DataTable
-                tbl = ds.Tables("Sys_Info")
+                Dim tbl As DataTable = ds.Tables("Sys_Info")
                 Dim dr As DataRow = tbl.NewRow
                 ' LAN is trimmed first, so leading or trailing spaces never reach the table.
                 dr("LAN") = LAN.Trim
@@ -515,8 +514,7 @@ Module BRANOVO_Verify
                 Conn.Open()
                 Dim ds As New DataSet()
                 Adp.Fill(ds, "Tnt_Info")
-                Dim tbl As New DataTable
-                tbl = ds.Tables("Tnt_Info")
+                Dim tbl As DataTable = ds.Tables("Tnt_Info")
                 Dim dr As DataRow = tbl.NewRow
                 ' Tnt_ID comes from Get_Tnt_ID, so the key is one above the largest stored ID, or
                 ' 1 for an empty table.
@@ -616,12 +614,10 @@ Module BRANOVO_Verify
             ' searches by that key and cannot work on a table without one.
             Adp.FillSchema(ds, SchemaType.Source, "Tnt_Info")
             Adp.Fill(ds, "Tnt_Info")
-            Dim tbl As New DataTable
-            tbl = ds.Tables("Tnt_Info")
-            Dim dr As DataRow = tbl.NewRow
+            Dim tbl As DataTable = ds.Tables("Tnt_Info")
             ' If no row has this Tnt_ID, Find returns Nothing and BeginEdit on the next line
             ' raises an exception.
-            dr = tbl.Rows.Find(Tnt_ID)
+            Dim dr As DataRow = tbl.Rows.Find(Tnt_ID)
             dr.BeginEdit()
             dr("Unit_No") = Unit_No
             dr("Unit_Add") = Unit_Add
@@ -770,7 +766,6 @@ Module BRANOVO_Verify
         BRANOVO_Lease.Tx14.Text = Tnt4_RHead
         BRANOVO_Lease.Tx17.Text = Tnt5_RHead
         BRANOVO_Lease.Tx20.Text = Tnt6_RHead
-        BRANOVO_Lease.Tx23.Text = Tnt7_RHead
         BRANOVO_Lease.Tx23.Text = Tnt7_RHead
         BRANOVO_Lease.Tx26.Text = Tnt8_RHead
         BRANOVO_Lease.Tx40.Text = Tnt9_RHead
