@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The jobs that keep the program's data: first-run setup, project edits, tenant saves and
+''' Keeping the program's data: first-run setup, project edits, tenant saves and
 ''' deletes, and the checks that guard a save or an exit.
 ''' </summary>
 Public Class DataTests

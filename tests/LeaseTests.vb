@@ -1,8 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The jobs of the main lease window, each run through its boxes, buttons and dialogs as a user
-''' runs them.
+''' Working in the main lease window through its boxes, buttons and dialogs, as a user does.
 ''' </summary>
 Public Class LeaseTests
 
