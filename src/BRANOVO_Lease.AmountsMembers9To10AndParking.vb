@@ -251,7 +251,7 @@ Partial Public Class BRANOVO_Lease
 
 #End Region
 
-#Region "***** 'Setting' Tenant Level #9 - Company Name *****"
+#Region "***** 'Setting' Tenant Level #9 - Name *****"
 
     Private Sub Tx38_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx38.TextChanged
 
@@ -422,7 +422,7 @@ Partial Public Class BRANOVO_Lease
 
 #End Region
 
-#Region "***** 'Setting' Tenant Level #10 - Company Name *****"
+#Region "***** 'Setting' Tenant Level #10 - Name *****"
 
     Private Sub Tx41_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx41.TextChanged
 
